@@ -74,7 +74,7 @@ Partial Class Form_Main
         '
         'TB_Name
         '
-        Me.TB_Name.DefaultText = "DestiPatch Favorit"
+        Me.TB_Name.DefaultText = "DestiPatcher Favorite"
         Me.TB_Name.Location = New System.Drawing.Point(50, 3)
         Me.TB_Name.Name = "TB_Name"
         Me.TB_Name.Size = New System.Drawing.Size(183, 20)
