@@ -9,4 +9,12 @@ Public Class MainWindowTests
                                              End Sub)
         Assert.Equal({"Form_Settings", "Form_Main"}, seen)
     End Sub
+
+    <Fact>
+    Sub AboutShowsNameAuthorAndVersion()
+        Using main = OpenMain()
+            Dim shown = Modals.Run(AddressOf main.MenuItem2.PerformClick)
+            Assert.Equal({"DestiPatcher by RenveRo" & vbCrLf & "Version 0.5"}, shown)
+        End Using
+    End Sub
 End Class
