@@ -42,8 +42,8 @@ Public Class Favorite
 
     Public Sub Append(ByVal pFilename As String)
         Dim s As String = "Favorite created."
+        Dim F As FileStream = Nothing
         Try
-            Dim F As FileStream
             ' Append creates a missing file and writes after the existing records, leaving them
             ' unchanged.
             F = new FileStream(pFilename,FileMode.Append)
@@ -103,6 +103,8 @@ Public Class Favorite
             s = "Error writing """ & pFilename & """: Argument Null Exception"
         Catch E as System.Security.SecurityException
             s = "Error writing """ & pFilename & """: Security Exception"
+        Catch E as System.UnauthorizedAccessException
+            s = "Error writing """ & pFilename & """: Access denied"
         Catch E as System.IO.FileNotFoundException
             s = "Error writing """ & pFilename & """: File not found"
         Catch E as System.IO.DirectoryNotFoundException
@@ -115,6 +117,9 @@ Public Class Favorite
             s = "Error writing """ & pFilename & """: Argument out of Range"
         Catch E as System.ArgumentException
             s = "Error writing """ & pFilename & """: Argument Exception"
+        Finally
+            ' A write that fails part-way still releases the file.
+            If F IsNot Nothing Then F.Close()
         End Try
         ' Shown on success and on every caught error.
         MessageBox.Show(s)

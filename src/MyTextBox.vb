@@ -37,7 +37,7 @@ Public Class MyTextBox
 
     Private Sub MyTextBox_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyUp
         ' Only letter keys lead on to the capitalisation check.
-        If e.KeyData < Asc("A") OrElse e.KeyCode > Asc("Z") Then
+        If e.KeyCode < Asc("A") OrElse e.KeyCode > Asc("Z") Then
             Return
         End If
 

@@ -78,6 +78,8 @@ Public Class UC_Coordinate
         Set(ByVal value As Double)
             _Coordinate = value
             TB_Degrees.Text = value.ToString
+            TB_Minutes.Text = "0.0"
+            TB_Seconds.Text = "0.0"
             Calculate()
         End Set
     End Property

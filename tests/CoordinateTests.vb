@@ -13,6 +13,9 @@ Public Class CoordinateTests
             Assert.Equal({"12.5125", "0.0", "0.0"}, {c.Degrees, c.Minutes, c.Seconds})
             Assert.Equal({"-13", "45", "0.0"}, click(c.Button_Minutes, "-12.25"))
             Assert.Equal({"-13", "30", "28.125"}, click(c.Button_Seconds, "-12.4921875"))
+            c.Minutes = "30" : c.Seconds = "45"
+            c.Coordinate = 1.5
+            Assert.Equal(1.5, c.Coordinate)
         End Using
     End Sub
 

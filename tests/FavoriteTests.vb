@@ -39,10 +39,14 @@ Public Class FavoriteTests
     End Sub
 
     <Fact>
-    Sub MissingFolderIsReportedAndNothingIsWritten()
+    Sub UnwritablePathIsReportedAndNothingIsWritten()
         Dim file = Path.Combine(Folder, "missing", "MY FAVORITES.DAT")
-        Dim shown = Modals.Run(Sub() Call New Favorite("Home", 4.5, 52.25).Append(file))
-        Assert.Equal({"Error writing """ & file & """: Directory not found"}, shown)
+        Dim shown = Modals.Run(Sub()
+                                   Call New Favorite("Home", 4.5, 52.25).Append(file)
+                                   Call New Favorite("Home", 4.5, 52.25).Append(Folder)
+                               End Sub)
+        Assert.Equal({"Error writing """ & file & """: Directory not found",
+                      "Error writing """ & Folder & """: Access denied"}, shown)
         Assert.False(Directory.Exists(Path.GetDirectoryName(file)))
     End Sub
 End Class
