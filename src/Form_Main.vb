@@ -101,7 +101,7 @@ Public Class Form_Main
         End If
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         MessageBox.Show("DestiPatcher by RenveRo" & Chr(13) & Chr(10) & "Version 0.5")
     End Sub
 
