@@ -102,7 +102,7 @@ Public Class Form_Main
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
-        MessageBox.Show("DestiPatcher by RenveRo" & Chr(13) & Chr(10) & "Version 0.5")
+        MessageBox.Show("DestiPatcher by RenveRo" & vbCrLf & "Version 0.5")
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
