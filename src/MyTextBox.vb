@@ -47,7 +47,7 @@ Public Class MyTextBox
         Dim pos As Integer = Me.SelectionStart
 
         'Upper first letter of each word
-        If pos > 1 AndAlso CType(data(pos - 2), String) = " " Then
+        If pos > 1 AndAlso data(pos - 2) = " "c Then
             data(pos - 1) = Char.ToUpper(data(pos - 1))
             Me.Text = New String(data)
             ' Replacing Text moves the caret, so it is put back.
